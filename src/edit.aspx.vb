@@ -182,18 +182,18 @@ Partial Class admin_pstrength_edit
 
 
     ''' <summary>
-    ''' Copies every form value to the checker, not only the one that changed. Any non-numeric rule
-    ''' box throws here.
+    ''' Copies every form value to the checker, not only the one that changed. Val reads a blank or
+    ''' non-numeric rule box as 0, as the weighting handlers read theirs, so the validators can report it.
     ''' </summary>
     Public Sub UpdatePasswordStrengthPolicy()
         Dim _calculationWeighting As String = ""
         _calculationWeighting = LengthWeighting.Text + ";" + NumericWeighting.Text + ";" + CasingWeighting.Text + ";" + SymbolWeighting.Text
 
-        PasswordStrength.MinimumLowerCaseCharacters = CType(MinimumLowerCaseCharacters.Text, Integer)
-        PasswordStrength.MinimumNumericCharacters = CType(MinimumNumericCharacters.Text, Integer)
-        PasswordStrength.MinimumSymbolCharacters = CType(MinimumSymbolCharacters.Text, Integer)
-        PasswordStrength.MinimumUpperCaseCharacters = CType(MinimumUpperCaseCharacters.Text, Integer)
-        PasswordStrength.PreferredPasswordLength = CType(PreferredPasswordLength.Text, Integer)
+        PasswordStrength.MinimumLowerCaseCharacters = Val(MinimumLowerCaseCharacters.Text)
+        PasswordStrength.MinimumNumericCharacters = Val(MinimumNumericCharacters.Text)
+        PasswordStrength.MinimumSymbolCharacters = Val(MinimumSymbolCharacters.Text)
+        PasswordStrength.MinimumUpperCaseCharacters = Val(MinimumUpperCaseCharacters.Text)
+        PasswordStrength.PreferredPasswordLength = Val(PreferredPasswordLength.Text)
         PasswordStrength.RequiresUpperAndLowerCaseCharacters = CType(RequiresUpperAndLowerCase.SelectedValue, Boolean)
         PasswordStrength.CalculationWeightings = _calculationWeighting
     End Sub
