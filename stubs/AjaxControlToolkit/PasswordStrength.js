@@ -27,9 +27,11 @@ function PasswordStrength_init(s) {
         indicator.style.display = length ? '' : 'none';
         indicator.className = s.styles[level];
         indicator.textContent = s.prefixText + s.descriptions[level];
+        if (!length) return;
         // DisplayPosition BelowRight: under the box, at its right edge.
-        indicator.style.left = (box.offsetLeft + box.offsetWidth) + 'px';
-        indicator.style.top = (box.offsetTop + box.offsetHeight) + 'px';
+        var area = indicator.offsetParent.getBoundingClientRect(), at = box.getBoundingClientRect();
+        indicator.style.left = (at.right - area.left) + 'px';
+        indicator.style.top = (at.bottom - area.top) + 'px';
     }
     box.addEventListener('input', update);
     update();
