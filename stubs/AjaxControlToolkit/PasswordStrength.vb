@@ -48,7 +48,7 @@ Namespace AjaxControlToolkit
             Dim _settings As New Dictionary(Of String, Object) From {
                 {"target", NamingContainer.FindControl(TargetControlID).ClientID},
                 {"helpLabel", NamingContainer.FindControl(HelpStatusLabelID).ClientID},
-                {"displayPosition", DisplayPosition}, {"indicatorType", StrengthIndicatorType}, {"prefixText", PrefixText},
+                {"prefixText", PrefixText},
                 {"descriptions", TextStrengthDescriptions.Split(";"c)}, {"styles", TextStrengthDescriptionStyles.Split(";"c)},
                 {"weightings", CalculationWeightings}, {"minimumLowerCase", MinimumLowerCaseCharacters},
                 {"minimumUpperCase", MinimumUpperCaseCharacters}, {"minimumNumeric", MinimumNumericCharacters},
