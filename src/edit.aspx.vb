@@ -9,22 +9,23 @@ Partial Class admin_pstrength_edit
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        ' The session and role checks run on every request, postbacks included.
+        'QueryString security checking
+        '--------------------------------------------------------------
+        Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
+        '--------------------------------------------------------------
+
+        litHead.Text = System.Environment.NewLine + Common.ReturnCSSStyling() ' This needs to be called from the pages codebehind, so that the StyleSheet can be loaded from the profile
+
+        If SecurityAdmin.QueryIfSecurityAdminRole("PS Password Strength Policies") = False Then
+            ' This redirect ends the response, so a non-administrator never reaches
+            ' PopulateFields or a change or save handler.
+            Response.Redirect("/error/nonsecurityadmin.aspx")
+        End If
+
         ' Setup runs only on the first request. Postbacks skip it so that edited values are not
         ' reloaded over, and the change and save handlers run against what the user entered.
         If Me.Page.IsPostBack = False Then
-            'QueryString security checking
-            '--------------------------------------------------------------
-            Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
-            '--------------------------------------------------------------
-
-            litHead.Text = System.Environment.NewLine + Common.ReturnCSSStyling() ' This needs to be called from the pages codebehind, so that the StyleSheet can be loaded from the profile
-
-            If SecurityAdmin.QueryIfSecurityAdminRole("PS Password Strength Policies") = False Then
-                ' This redirect ends the response, so a non-administrator never reaches
-                ' PopulateFields.
-                Response.Redirect("/error/nonsecurityadmin.aspx")
-            End If
-
             PopulateFields()
             Password.Focus()
 

@@ -29,6 +29,15 @@ Public Class EditPageTests
         Dim _browser As New Browser("plainuser", "User-Pass1")
         _browser.Open("/edit.aspx?PasswordStrengthPolicyID=1")
         Assert.Equal("/error/nonsecurityadmin.aspx", _browser.Url.AbsolutePath)
+        ' Nor may they save a form that an administrator's page left them.
+        Dim _administrator = Browser.Administrator()
+        _administrator.Open("/edit.aspx?PasswordStrengthPolicyID=1")
+        _browser.Url = _administrator.Url
+        _browser.Html = _administrator.Html
+        _browser.PostBack("SaveButton", New Dictionary(Of String, String) From {{"PolicyName", "Plain User Edit"}})
+        Assert.Equal("/error/nonsecurityadmin.aspx", _browser.Url.AbsolutePath)
+        _administrator.Open("/edit.aspx?PasswordStrengthPolicyID=1")
+        Assert.NotEqual("Plain User Edit", _administrator.Fields()("PolicyName"))
     End Sub
 
     <Fact>
