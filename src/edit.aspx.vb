@@ -15,8 +15,6 @@ Partial Class admin_pstrength_edit
         Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
         '--------------------------------------------------------------
 
-        litHead.Text = System.Environment.NewLine + Common.ReturnCSSStyling() ' This needs to be called from the pages codebehind, so that the StyleSheet can be loaded from the profile
-
         If SecurityAdmin.QueryIfSecurityAdminRole("PS Password Strength Policies") = False Then
             ' This redirect ends the response, so a non-administrator never reaches
             ' PopulateFields or a change or save handler.
@@ -26,6 +24,8 @@ Partial Class admin_pstrength_edit
         ' Setup runs only on the first request. Postbacks skip it so that edited values are not
         ' reloaded over, and the change and save handlers run against what the user entered.
         If Me.Page.IsPostBack = False Then
+            litHead.Text = System.Environment.NewLine + Common.ReturnCSSStyling() ' This needs to be called from the pages codebehind, so that the StyleSheet can be loaded from the profile
+
             PopulateFields()
             Password.Focus()
 
