@@ -46,7 +46,6 @@ Partial Class admin_pstrength_edit
     ''' </summary>
     Public Sub PopulateFields()
         Dim _PasswordStrengthPolicyIDArray(0) As String
-        Dim _CalculationWeightings As String = ""
         Dim _PasswordStrengthPolicy As New DataTable
         _PasswordStrengthPolicyIDArray(0) = Request.QueryString("PasswordStrengthPolicyID")
         ' The query takes an array of IDs, so the single ID is wrapped in a one-element array.
@@ -54,7 +53,7 @@ Partial Class admin_pstrength_edit
 
         If _PasswordStrengthPolicy.Rows.Count = 0 Then
             ' The page and method name are stored in session before the record-not-found redirect.
-            Session("FunctionCall") = "Page = " + Page.Request.Url.AbsolutePath + ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
+            Session("FunctionCall") = "Page = " + Page.Request.Url.AbsolutePath + ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Passing False lets the request continue, so Dispose below and the rest of Page_Load
             ' still run.
             Response.Redirect("/error/recordnotfound.aspx", False)
